@@ -1,0 +1,6 @@
+<%@ Page %>
+<!DOCTYPE html>
+<html>
+<head><title>Mobile site</title></head>
+<body>This is the mobile site.</body>
+</html>
